@@ -190,7 +190,7 @@ Partial Class frmTaskFormView
         'TaskEndDtDateTimePicker
         '
         Me.TaskEndDtDateTimePicker.CalendarMonthBackground = System.Drawing.SystemColors.GradientActiveCaption
-        Me.TaskEndDtDateTimePicker.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StudyTasksBindingSource, "TaskEndDt", True))
+        Me.TaskEndDtDateTimePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.StudyTasksBindingSource, "TaskEndDt", True))
         Me.TaskEndDtDateTimePicker.Location = New System.Drawing.Point(452, 151)
         Me.TaskEndDtDateTimePicker.Name = "TaskEndDtDateTimePicker"
         Me.TaskEndDtDateTimePicker.Size = New System.Drawing.Size(200, 20)
@@ -199,7 +199,7 @@ Partial Class frmTaskFormView
         'TaskStartDtDateTimePicker
         '
         Me.TaskStartDtDateTimePicker.CalendarMonthBackground = System.Drawing.SystemColors.GradientActiveCaption
-        Me.TaskStartDtDateTimePicker.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.StudyTasksBindingSource, "TaskStartDt", True))
+        Me.TaskStartDtDateTimePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.StudyTasksBindingSource, "TaskStartDt", True))
         Me.TaskStartDtDateTimePicker.Location = New System.Drawing.Point(452, 113)
         Me.TaskStartDtDateTimePicker.Name = "TaskStartDtDateTimePicker"
         Me.TaskStartDtDateTimePicker.Size = New System.Drawing.Size(200, 20)

@@ -17,27 +17,32 @@ Public Module TestDb
     End Function
 
     ''' <summary>
-    ''' Runs the action on the next open window of type T, from a timer, so that a modal window
-    ''' shown by the code under test is answered.
+    ''' Runs the action on the next visible window of type T (and of that class name, when given),
+    ''' from a timer, so that a modal window shown by the code under test is answered.
     ''' </summary>
-    Public Sub WhenShown(Of T As Form)(ByVal actAnswer As Action(Of T))
+    Public Sub WhenShown(Of T As Form)(ByVal actAnswer As Action(Of T), Optional ByVal strClassName As String = Nothing)
         Dim tmrWait As New Timer With {.Interval = 100}
         AddHandler tmrWait.Tick, Sub()
-                                     Dim frmOpen As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                     If frmOpen IsNot Nothing AndAlso frmOpen.Visible Then
+                                     Dim frmOpen As T = Application.OpenForms.OfType(Of T)().FirstOrDefault( _
+                                         Function(frm) frm.Visible AndAlso (strClassName Is Nothing OrElse frm.GetType().Name = strClassName))
+                                     If frmOpen IsNot Nothing Then
                                          tmrWait.Dispose()
-                                         actAnswer(frmOpen)
+                                         Try
+                                             actAnswer(frmOpen)
+                                         Catch ex As Exception
+                                             ' Closing the window lets the job return, so the test fails instead of waiting.
+                                             Console.Error.WriteLine(ex.ToString)
+                                             frmOpen.Close()
+                                         End Try
                                      End If
                                  End Sub
         tmrWait.Start()
     End Sub
 
     ''' <summary>
-    ''' Clicks the button of that text on the next message box, and records the message shown.
+    ''' Clicks the button of that text on the next message box.
     ''' </summary>
-    Public Sub AnswerMsgBox(ByVal strButton As String, Optional ByVal lstMessages As List(Of String) = Nothing)
-        WhenShown(Of Form)(Sub(frmBox)
-                               Debug.Print(frmBox.GetType().Name)
-                           End Sub)
+    Public Sub AnswerMsgBox(ByVal strButton As String)
+        WhenShown(Of Form)(Sub(frmBox) frmBox.Controls.OfType(Of Button)().First(Function(but) but.Text.Replace("&", "") = strButton).PerformClick(), "MessageBoxForm")
     End Sub
 End Module
