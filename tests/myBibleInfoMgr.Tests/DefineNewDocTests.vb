@@ -3,7 +3,7 @@ Public Class DefineNewDocTests
     Public Sub NewDocumentIsFiledUnderItsTopic()
         Dim strFolder As String = NewDatabase()
         Dim frmMain As New frmEditDoc
-        modFuncts.dbInsertRecord("[StudyTopics]", "[TopicId],[TopicTitle],[MemberId]", "5,'My Faith',1")
+        AddRows("[StudyTopics]", "[TopicId],[TopicTitle],[MemberId]", "5,'My Faith',1")
         frmMain.Show()
         WhenShown(Of frmDefineNewDoc)(Sub(frm)
                                           frm.tbDocName.Text = "Grace"
@@ -18,8 +18,34 @@ Public Class DefineNewDocTests
         Assert.Equal(1, CInt(drDoc("MemberId")))
         Assert.Equal(1, clsAppInit.EditDocId)
         Assert.Equal("My Faith\Grace.rtf", clsAppInit.DocFilename)
+        Assert.Equal(DialogResult.OK, CType(clsAppInit.LastFormProcessResult, DialogResult))
         Assert.True(Directory.Exists(Path.Combine(strFolder, "Docs", "My Faith")))
         Assert.Equal("My Faith\Grace.rtf", frmEditDoc.StudyDocName)
         frmMain.Close()
+    End Sub
+
+    ''' <summary>
+    ''' An empty name and the NONE topic are refused: the dialog stays open and adds no row.
+    ''' </summary>
+    <Fact>
+    Public Sub EmptyNameAndNoneTopicAreRefused()
+        NewDatabase()
+        Dim frmDoc As New frmDefineNewDoc
+        frmDefineNewDoc.StudyDocId = 0
+        frmDefineNewDoc.StudyDocName = ""
+        frmDoc.Show()
+        AnswerMsgBox("OK")
+        frmDoc.butOk.PerformClick()
+        Application.DoEvents()
+        frmDoc.tbDocName.Text = "Grace.rtf"
+        AnswerMsgBox("OK")
+        frmDoc.butOk.PerformClick()
+        Application.DoEvents()
+        Assert.True(frmDoc.Visible)
+        Assert.Equal("NONE", frmDoc.cbTopics.Text)
+        Assert.Contains("Must specify a document name.", Messages(0))
+        Assert.Contains("Must select different Topic to assign document.", Messages(1))
+        Assert.Equal(-1, modFuncts.dbLookupLng("[StudyDocs]", "[DocId]", "[DocName] = 'Grace.rtf'"))
+        frmDoc.Close()
     End Sub
 End Class
