@@ -204,7 +204,7 @@ Public Class frmSelectLink
 
             '    Use the above to delete that one record via an SQL
             DbDeleteRecords("[StudyDocLinks]", "[LinkDocId] = " & lngLinkDocId.ToString & " AND [AnchorDocId] = " & lngDocId.ToString _
-             & " AND [AnchorBkmkId] = " & lngBkmkId)
+             & " AND [AnchorBkmkId] = " & lngBkmkId & " AND [LinkBkmkId] = " & intLinkBkmkId)
 
             '    Refresh the gridview without the missing row
             'run the query and get the datatable

@@ -65,4 +65,22 @@ Public Class ProjectsTests
         Assert.Contains("Chapters 1 to 8", drTask("TaskNotes").ToString)
         Assert.StartsWith("{\rtf", drTask("TaskNotes").ToString)
     End Sub
+
+    <Fact>
+    Public Sub ProjectCancelSavesNothing()
+        NewDatabase()
+        AddRows("[StudyProjs]", "[ProjId],[ProjName],[MemberId]", "7,'Romans Study',1")
+        Dim frmProjs As New frmEditProjects
+        frmProjs.Show()
+        frmProjs.StudyProjsBindingSource.Position = frmProjs.StudyProjsBindingSource.Find("ProjId", 7)
+        WhenShown(Of frmProjectFormView)(Sub(frmProj)
+                                             Assert.Equal("Romans Study", frmProj.ProjNameTextBox.Text)
+                                             frmProj.ProjNameTextBox.Text = "Dropped"
+                                             frmProj.ValidateChildren()
+                                             frmProj.butCancel.PerformClick()
+                                         End Sub)
+        frmProjs.butEditProject.PerformClick()
+        frmProjs.Close()
+        Assert.Equal("Romans Study", modFuncts.dbLookup("[StudyProjs]", "[ProjName]", "[ProjId] = 7"))
+    End Sub
 End Class

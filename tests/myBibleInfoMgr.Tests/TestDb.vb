@@ -13,6 +13,7 @@ Public Module TestDb
         Directory.CreateDirectory(strFolder)
         AppDomain.CurrentDomain.SetData("DataDirectory", strFolder)
         Messages.Clear()
+        Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
         For Each tmrWait As Timer In lstWaiting
             tmrWait.Dispose()
         Next
@@ -46,9 +47,9 @@ Public Module TestDb
                                          Try
                                              actAnswer(frmOpen)
                                          Catch ex As Exception
-                                             ' Closing the window lets the job return, so the test fails instead of waiting.
-                                             Console.Error.WriteLine(ex.ToString)
+                                             ' The window is closed and the failure thrown on through the job to the test.
                                              frmOpen.Close()
+                                             Throw
                                          End Try
                                      End If
                                  End Sub

@@ -1,0 +1,69 @@
+''' <summary>
+''' Define Bookmark from the main window, on bookmark 1 of "Grace.rtf" under "My Faith"; a link is
+''' anchored at it.
+''' </summary>
+Public Class DefineBkmkTests
+    Private ReadOnly frmMain As New frmEditDoc
+
+    Public Sub New()
+        NewDatabase()
+        AddRows("[StudyTopics]", "[TopicId],[TopicTitle],[MemberId]", "5,'My Faith',1")
+        AddRows("[StudySubtopics]", "[TopicId],[SubtopicId],[SubtopicTitle]", "5,1,'Grace'", "5,2,'Works'")
+        AddRows("[StudyDocs]", "[DocId],[DocName],[TopicId],[MemberId]", "1,'Grace.rtf',5,1")
+        AddRows("[StudyBkmks]", "[PKeyId],[DocId],[BkmkId],[BkmkName],[BkmkDescr],[TopicId],[SubtopicId]", "1,1,1,'[Saved]','Eph 2',5,2")
+        AddRows("[StudyDocLinks]", "[PKeyId],[LinkDocId],[AnchorDocId],[JoinId],[AnchorBkmkId],[AnchorBkmkName],[LinkBkmkId]", "1,2,1,1,1,'[Saved]',1")
+        frmMain.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Ok saves the bracketed name, description, topic and subtopic, and renames the anchor of
+    ''' its links.
+    ''' </summary>
+    <Fact>
+    Public Sub OkSavesTheBookmarkAndRenamesItsLinks()
+        WhenShown(Of frmDefineBkmk)(Sub(frmBkmk)
+                                        Assert.Equal("Define Bookmark [Saved]", frmBkmk.Text)
+                                        Assert.Equal("Works", frmBkmk.cbSubTopics.Text)
+                                        frmBkmk.tbBkmkName.Text = "Saved by grace"
+                                        frmBkmk.tbBkmkDescr.Text = "Eph 2:8"
+                                        frmBkmk.cbSubTopics.SelectedIndex = frmBkmk.cbSubTopics.FindStringExact("Grace")
+                                        frmBkmk.ValidateChildren()
+                                        frmBkmk.butOk.PerformClick()
+                                    End Sub)
+        frmMain.butDefineBkmk.PerformClick()
+        Dim drBkmk As DataRow = modFuncts.DBGetRow("[StudyBkmks]", "[PKeyId] = 1")
+        Assert.Equal("[Saved by grace]", drBkmk("BkmkName"))
+        Assert.Equal("Eph 2:8", drBkmk("BkmkDescr"))
+        Assert.Equal(5, CInt(drBkmk("TopicId")))
+        Assert.Equal(1, CInt(drBkmk("SubtopicId")))
+        Assert.Equal("[Saved by grace]", modFuncts.dbLookup("[StudyDocLinks]", "[AnchorBkmkName]", "[PKeyId] = 1"))
+        Assert.Equal(1, clsAppInit.LastFormProcessResult)
+        Assert.Equal("[Saved by grace]", frmMain.StudyBkmksBindingSource.Current("BkmkName"))
+        frmMain.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CancelSavesNothing()
+        WhenShown(Of frmDefineBkmk)(Sub(frmBkmk)
+                                        frmBkmk.tbBkmkName.Text = "[Changed]"
+                                        frmBkmk.butCancel.PerformClick()
+                                    End Sub)
+        frmMain.butDefineBkmk.PerformClick()
+        Assert.Equal(0, clsAppInit.LastFormProcessResult)
+        Assert.Equal("[Saved]", modFuncts.dbLookup("[StudyBkmks]", "[BkmkName]", "[PKeyId] = 1"))
+        frmMain.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A bookmark with no row is reported with -1.
+    ''' </summary>
+    <Fact>
+    Public Sub MissingBookmarkReportsMinusOne()
+        modFuncts.DbDeleteRecords("[StudyBkmks]", "[PKeyId] = 1")
+        AnswerMsgBox("OK")
+        frmMain.butDefineBkmk.PerformClick()
+        Assert.Equal(-1, clsAppInit.LastFormProcessResult)
+        Assert.Contains("Database corruption, bookmark not found.", Messages(0))
+        frmMain.Close()
+    End Sub
+End Class
