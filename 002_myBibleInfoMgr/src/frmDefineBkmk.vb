@@ -227,6 +227,7 @@ Public Class frmDefineBkmk
     End Sub
 
     Private Sub frmDefineBkmk_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+
         ' Load closed the form when the row was not found.
         If drBkmks Is Nothing Then Exit Sub
         ' Show the new bookmark values.

@@ -90,6 +90,7 @@ Public Class frmEditDoc
         frmDefineBkmk.StudyBkmkId = drBkmk("BkmkId")
         frmDefineBkmk.StudyBkmkName = drBkmk("BkmkName")
         frmDefineBkmk.DefineBkmkFormCaption = "Define Bookmark " & drBkmk("BkmkName")
+        clsAppInit.LastFormProcessResult = 0
         frmDefineBkmk.ShowDialog()
         frmDefineBkmk.Dispose()
         If clsAppInit.LastFormProcessResult = 1 Then

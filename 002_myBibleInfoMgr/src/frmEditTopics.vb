@@ -42,24 +42,26 @@ Public Class frmEditTopics
     End Function
 
     Private Sub butAddTopic_Click(sender As System.Object, e As System.EventArgs) Handles butAddTopic.Click
+        Dim strTitle As String = GetTitle()
         Dim lngTopicId As Int64
-        If GetTitle() = "" Then
+        If strTitle = "" Then
             Exit Sub
         End If
         lngTopicId = dbNextTableId("[TopicId]")
         If lngTopicId = 0 Then
             Exit Sub
         End If
-        Me.MyBibleStudyDataDataSet.StudyTopics.Rows.Add(lngTopicId, GetTitle(), clsAppInit.MemberId)
+        Me.MyBibleStudyDataDataSet.StudyTopics.Rows.Add(lngTopicId, strTitle, clsAppInit.MemberId)
         Me.StudyTopicsTableAdapter.Update(Me.MyBibleStudyDataDataSet)
         tbTitle.Text = ""
         FillTopics(lngTopicId)
     End Sub
 
     Private Sub butAddSubtopic_Click(sender As System.Object, e As System.EventArgs) Handles butAddSubtopic.Click
+        Dim strTitle As String = GetTitle()
         Dim lngTopicId As Int64
         Dim lngSubtopicId As Int64
-        If Me.StudyTopicsBindingSource.Current Is Nothing OrElse GetTitle() = "" Then
+        If Me.StudyTopicsBindingSource.Current Is Nothing OrElse strTitle = "" Then
             Exit Sub
         End If
         lngTopicId = Me.StudyTopicsBindingSource.Current("TopicId")
@@ -67,7 +69,7 @@ Public Class frmEditTopics
         If lngSubtopicId = 0 Then
             Exit Sub
         End If
-        Me.MyBibleStudyDataDataSet.StudySubtopics.Rows.Add(lngTopicId, lngSubtopicId, GetTitle())
+        Me.MyBibleStudyDataDataSet.StudySubtopics.Rows.Add(lngTopicId, lngSubtopicId, strTitle)
         Me.StudySubtopicsTableAdapter.Update(Me.MyBibleStudyDataDataSet)
         tbTitle.Text = ""
         FillTopics(lngTopicId)
