@@ -106,6 +106,7 @@ Public Class frmDefineNewDoc
         Else
             strChoice = 0
         End If
+        If strChoice = "3" Then Exit Sub 'cancel: nothing saved, the dialog stays open
         ' Set before saving so callers see the new name; it is put back below if the save returns
         ' no id.
         strDocName = strNewDoc '4/13/16
@@ -662,12 +663,14 @@ Public Class frmDefineNewDoc
         'need to assign valuemember to target datamember of cbb
         StudyTasksTableAdapter.FillByProjId(Me.MyBibleStudyDataDataSet.StudyTasks, _
             cbProjects.SelectedValue.ToString)
+        cbTasks.SelectedIndex = StudyTasksBindingSource.Position
         cbTasks.Refresh()
     End Sub
 
     Private Sub cbTopics_SelectionChangeCommitted(sender As Object, e As System.EventArgs) Handles cbTopics.SelectionChangeCommitted
         StudySubtopicsTableAdapter.FillByTopicId(Me.MyBibleStudyDataDataSet.StudySubtopics, _
             cbTopics.SelectedValue.ToString)
+        cbSubtopics.SelectedIndex = StudySubtopicsBindingSource.Position
         cbSubtopics.Refresh()
         booTopicChanged = True
     End Sub

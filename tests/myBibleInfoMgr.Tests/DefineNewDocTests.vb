@@ -25,6 +25,39 @@ Public Class DefineNewDocTests
     End Sub
 
     ''' <summary>
+    ''' A topic and a project picked as a user picks them refill the subtopic and task lists; the
+    ''' subtopic and task they then show are saved.
+    ''' </summary>
+    <Fact>
+    Public Sub RefilledSubtopicAndTaskShownAreSaved()
+        NewDatabase()
+        AddRows("[StudyTopics]", "[TopicId],[TopicTitle],[MemberId]", "5,'My Salvation',1")
+        AddRows("[StudySubtopics]", "[TopicId],[SubtopicId],[SubtopicTitle]", "5,3,'Works'", "5,2,'Grace Alone'")
+        AddRows("[StudyProjs]", "[ProjId],[ProjName],[MemberId]", "4,'Study Romans',1")
+        AddRows("[StudyTasks]", "[ProjId],[TaskId],[TaskName],[MemberId]", "4,3,'Write notes',1", "4,2,'Read chapter 3',1")
+        Dim frmMain As New frmEditDoc
+        frmMain.Show()
+        Dim miCommitted As Reflection.MethodInfo = GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        WhenShown(Of frmDefineNewDoc)(Sub(frm)
+                                          frm.tbDocName.Text = "Hope"
+                                          frm.ValidateChildren()
+                                          frm.cbTopics.SelectedIndex = frm.cbTopics.FindStringExact("My Salvation")
+                                          miCommitted.Invoke(frm.cbTopics, {EventArgs.Empty})
+                                          frm.cbProjects.SelectedIndex = frm.cbProjects.FindStringExact("Study Romans")
+                                          miCommitted.Invoke(frm.cbProjects, {EventArgs.Empty})
+                                          Assert.Equal("Grace Alone", frm.cbSubtopics.Text)
+                                          Assert.Equal("Read chapter 3", frm.cbTasks.Text)
+                                          frm.butOk.PerformClick()
+                                      End Sub)
+        frmMain.butNewDoc.PerformClick()
+        frmMain.Close()
+        Dim drDoc As DataRow = modFuncts.DBGetRow("[StudyDocs]", "[DocName] = 'Hope.rtf'")
+        Assert.Equal(2, CInt(drDoc("SubtopicId")))
+        Assert.Equal(4, CInt(drDoc("ProjId")))
+        Assert.Equal(2, CInt(drDoc("TaskId")))
+    End Sub
+
+    ''' <summary>
     ''' An empty name and the NONE topic are refused: the dialog stays open and adds no row.
     ''' </summary>
     <Fact>

@@ -4,6 +4,7 @@
 ''' </summary>
 Public Class DocSpecsTests
     Private ReadOnly strTopicFolder As String
+    Private booSpecsLeftOpen As Boolean
 
     Public Sub New()
         NewDatabase()
@@ -38,6 +39,8 @@ Public Class DocSpecsTests
                                                                        End Sub)
                                           End If
                                           frmDoc.butOk.PerformClick()
+                                          booSpecsLeftOpen = frmDoc.Visible
+                                          If booSpecsLeftOpen Then frmDoc.Close()
                                       End Sub)
         frmMain.butDocSpecs.PerformClick()
         frmMain.Close()
@@ -72,6 +75,15 @@ Public Class DocSpecsTests
         Assert.Equal("Mercy.rtf", drDoc("DocName"))
         Assert.Equal(6, CInt(drDoc("TopicId")))
         Assert.Equal("My Hope\Mercy.rtf", clsAppInit.DocFilename)
+    End Sub
+
+    <Fact>
+    Public Sub CancelOptionSavesNothingAndKeepsTheDialogOpen()
+        EditSpecs(Sub(frmDoc) frmDoc.tbDocName.Text = "GraceX", "3")
+        Assert.True(booSpecsLeftOpen)
+        Assert.Equal("Grace.rtf", modFuncts.dbLookup("[StudyDocs]", "[DocName]", "[DocId] = 1"))
+        Assert.True(File.Exists(strTopicFolder & "Grace.rtf"))
+        Assert.False(File.Exists(strTopicFolder & "GraceX.rtf"))
     End Sub
 
     ''' <summary>
