@@ -27,6 +27,6 @@ Public Class rtbUIElems
     Private Event rtbStatusChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
 
     Protected Sub OnStatusChanged()
-        RaiseEvent rtbStatusChanged(Me, New PropertyChangedEventArgs(strStatus))
+        RaiseEvent rtbStatusChanged(Me, New PropertyChangedEventArgs("rtbChangeStatus"))
     End Sub
 End Class

@@ -66,7 +66,7 @@ Public Class frmDefineBkmk
         ' These binding source filters decide which topics the combobox offers.
         If clsAppInit.MemberRights = 1 Then
             ' For MBIM-level access rights add back the MBIM topics.
-            If String.Compare(frmEditDoc.StudyDocName.Substring(0, 4), "MBIM") = 0 Then
+            If frmEditDoc.StudyDocName.StartsWith("MBIM") Then
                 Me.StudyTopicsBindingSource.Filter = "[TopicTitle] LIKE 'MBIM%' OR [TopicTitle] = 'NONE'"
             End If
         Else
@@ -186,10 +186,10 @@ Public Class frmDefineBkmk
             strKey = "[DocId] = " & lngDocId.ToString & " AND [BkmkId] = " & tbBkmkId.Text
 
             recs = dbUpdateRecord("[StudyBkmks]", strFields, strValues, strKey)
-            ' This failure is only reported. The link rename and the success result below still
-            ' run.
+            ' On failure the form stays open, as on an error below.
             If recs <= 0 Then
                 MsgBox("Update of Bookmarks table failed.", vbExclamation, "Database Error")
+                Exit Sub
             End If
 
             ' Now check to see if the bookmark name has changed.

@@ -56,7 +56,7 @@ Public Class frmDefineNewDoc
             Exit Sub
         End If
         'Must verify that new doc is not assigned to MBIM topic
-        If cbTopics.Text = "NONE" Or (cbTopics.Text.Substring(0, 4) = "MBIM" And clsAppInit.EditSysDocs = False) Then
+        If cbTopics.Text.Length = 0 Or cbTopics.Text = "NONE" Or (cbTopics.Text.StartsWith("MBIM") And clsAppInit.EditSysDocs = False) Then
             MsgBox("Must select different Topic to assign document.", MsgBoxStyle.Information)
             cbTopics.Focus()
             Exit Sub
@@ -81,19 +81,14 @@ Public Class frmDefineNewDoc
             strOrigDocName = drDocs(0)("DocName")
         End If
         If strOrigDocName <> tbDocName.Text Or strOrigTopic <> cbTopics.Text Then
-            ' False only when a file of this name already exists under the topic and the user
-            ' declines to delete it; nothing is saved.
-            If Not CheckDocExists() Then
-                Exit Sub
-            End If
             ' Leaving an MBIM topic always copies (choice 2) and resets the id to 0, so
             ' UpdateDocSpecs adds a new StudyDocs record and the MBIM record is left as it is.
-            If strOrigTopic.Substring(0, 4) = "MBIM" Then
+            If strOrigTopic.StartsWith("MBIM") Then
                 strChoice = "2" 'copy since id of mbim topic files will be changed to myBible topic
                 lngDocId = 0
             Else
                 'doc name or Topic folder changed  
-                If strOrigTopic.Substring(0, 4) <> "MBIM" And cbTopics.Text.Substring(0, 4) = "MBIM" Then
+                If Not strOrigTopic.StartsWith("MBIM") And cbTopics.Text.StartsWith("MBIM") Then
                     'trying to change topic to doc to MBIM topic
                     If MsgBox("Advise not to update MBIM docs from docs in other topics." & vbCr & "Select Ok if absolutely certain", MsgBoxStyle.OkCancel, "Warning") = MsgBoxResult.Cancel Then Exit Sub
                     strChoice = GetAction(strOrigDocName, strOrigTopic, strNewDoc)
@@ -103,16 +98,24 @@ Public Class frmDefineNewDoc
                     strChoice = 0
                 End If
             End If
+            If strChoice = "3" Then Exit Sub 'cancel: nothing saved, the dialog stays open
+            ' False only when a file of this name already exists under the topic and the user
+            ' declines to delete it; nothing is saved. Asked once the action is chosen, so that a
+            ' cancel above deletes nothing.
+            If Not CheckDocExists() Then
+                lngDocId = lngOrigDocId
+                Exit Sub
+            End If
         Else
             strChoice = 0
         End If
-        If strChoice = "3" Then Exit Sub 'cancel: nothing saved, the dialog stays open
         ' Set before saving so callers see the new name; it is put back below if the save returns
         ' no id.
         strDocName = strNewDoc '4/13/16
         lngReturn = UpdateDocSpecs(strChoice)
         If lngReturn <= 0 Then
-            strDocName = strOrigTopic & "\" & strOrigDocName
+            ' A new doc's original name already holds its topic.
+            strDocName = If(lngOrigDocId = 0, strOrigDocName, strOrigTopic & "\" & strOrigDocName)
             lngDocId = lngOrigDocId
         Else
             ' lngReturn is the doc id: the new id after an add or copy, otherwise the unchanged
@@ -140,7 +143,7 @@ Public Class frmDefineNewDoc
         lngDocId = lngNewDocId
         Select Case CInt(strChoice)
             Case 0
-                If cbTopics.Text.Substring(0, 4) = "MBIM" Then
+                If cbTopics.Text.StartsWith("MBIM") Then
                     'check for mbsa bookmarks and update topics
                     ChangeBkmkTopicsToMBSA(lngDocId)
 
@@ -160,7 +163,7 @@ Public Class frmDefineNewDoc
                     Return False
                 End Try
                 ' "My " is three characters including the space.
-                If strOrigTopic.Substring(0, 3) = "My " And cbTopics.Text.Substring(0, 4) = "MBIM" Then
+                If strOrigTopic.StartsWith("My ") And cbTopics.Text.StartsWith("MBIM") Then
                     'moving from my bible to mbim so need to check for bookmarks and update topics
                     'only need to check bookmark records in this doc
                     If Not ChangeBkmkTopicsToMBSA(lngDocId) Then
@@ -181,11 +184,12 @@ Public Class frmDefineNewDoc
                     End Try
                 Else
                     MsgBox("Copy of document failed.", MsgBoxStyle.Exclamation, "Database error")
+                    DbDeleteRecords("[StudyDocs]", "[DocId] = " & lngNewDocId.ToString)
                     strDocName = strOrigTopic & "\" & strOrigDocName
                     lngDocId = lngOrigDocId
                     Return False
                 End If
-                If strOrigTopic.Substring(0, 3) = "My " And cbTopics.Text.Substring(0, 4) = "MBIM" Then
+                If strOrigTopic.StartsWith("My ") And cbTopics.Text.StartsWith("MBIM") Then
                     'moving from my bible to mbim so need to check for bookmarks and update topics
                     'only need to check bookmark records in this doc
                     If Not ChangeBkmkTopicsToMBSA(lngDocId) Then
@@ -333,6 +337,7 @@ Public Class frmDefineNewDoc
             End If
         Else
             DbDeleteRecords("[StudyBkmks]", "[DocId] = " & lngNewId.ToString)
+            DbDeleteRecords("[DocBkmkIds]", "[DocId] = " & lngNewId.ToString)
             DbDeleteRecords("[StudyDocLinks]", "[AnchorDocId] = " & lngNewId.ToString & _
                 " OR [LinkDocId] = " & lngNewId.ToString)
         End If
@@ -515,11 +520,10 @@ Public Class frmDefineNewDoc
         strOrigMember = ""
         If drDocs.Count > 0 Then
             strOrigMember = dbLookup("[Members]", "[UserName]", "[MemberId] = " & drDocs(0).Item("MemberId").ToString)
-            ' FindString picks the first name that starts with the given text. It returns -1 when
-            ' none matches, which leaves no owner selected.
-            cbbMembers.SelectedIndex = cbbMembers.FindString(strOrigMember)
+            ' FindStringExact returns -1 when no name matches, which leaves no owner selected.
+            cbbMembers.SelectedIndex = cbbMembers.FindStringExact(strOrigMember)
         Else
-            cbbMembers.SelectedIndex = cbbMembers.FindString(clsAppInit.UserName)
+            cbbMembers.SelectedIndex = cbbMembers.FindStringExact(clsAppInit.UserName)
         End If
     End Sub
 
@@ -782,9 +786,9 @@ Public Class frmDefineNewDoc
                     lngSubtopicId = lngDefaultSubtopicId
                     MsgBox("Bookmark assigned to topic that no longer exists Bkmk Keyid = " _
                            & drBkmk.Item("PKeyId").ToString, MsgBoxStyle.Exclamation, "Topic Error")
-                ElseIf strTopicTitle.Substring(0, 4) = "MBIM" Or strTopicTitle = "NONE" Then
+                ElseIf strTopicTitle.StartsWith("MBIM") Or strTopicTitle = "NONE" Then
                     lngTopicId = 0
-                ElseIf strTopicTitle.Substring(0, 3) = "My " Then
+                ElseIf strTopicTitle.StartsWith("My ") Then
                     'change topic from mybible to mbim doctrines of faith
                     strTopicTitle = strTopicTitle.Replace("My ", "MBIM ")
                     strWhere = "[TopicTitle] = '" & strTopicTitle.Replace("'", "''") & "'"
@@ -866,7 +870,7 @@ Public Class frmDefineNewDoc
                                                    drLink.Item("AnchorDocId").ToString)
                 strTopicTitle = modFuncts.dbLookup("[StudyTopics]", "[TopicTitle]", "[TopicId] = " & _
                                                    lngTopicId.ToString)
-                If strTopicTitle.Substring(0, 4) <> "MBIM" Then
+                If Not strTopicTitle.StartsWith("MBIM") Then
                     'Something is wrong and need to repair link anchors 
                     MsgBox("Bookmark linked to anchor in non-MBIM doc" & _
                            "DocId = " & lngDocId.ToString & " BkmkId = " & _

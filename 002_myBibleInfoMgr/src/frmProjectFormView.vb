@@ -68,7 +68,7 @@ Public Class frmProjectFormView
             Dim p1 As New SqlServerCe.SqlCeParameter
             p1.ParameterName = "@pNotes"
             p1.Value = rtbProjNotes.Rtf
-            p1.SqlDbType = SqlDbType.NVarChar
+            p1.SqlDbType = SqlDbType.NText
 
             Dim p2 As New SqlServerCe.SqlCeParameter
             p2.ParameterName = "@pProjId"
@@ -83,6 +83,7 @@ Public Class frmProjectFormView
             _icmd.Connection.Open()
 
             Dim _rowsAffected As Int32 = _icmd.ExecuteNonQuery()
+            _icmd.Connection.Close()
         End If
         Me.Close()
     End Sub
@@ -103,8 +104,9 @@ Public Class frmProjectFormView
 
     Private Sub tsbFont_Click(sender As Object, e As EventArgs) Handles tsbFont.Click
         Dim fd1 As New FontDialog
-        fd1.ShowDialog()
-        rtbProjNotes.SelectionFont = fd1.Font
+        If fd1.ShowDialog() = DialogResult.OK Then
+            rtbProjNotes.SelectionFont = fd1.Font
+        End If
     End Sub
 
     Private Sub tsbForeColor_Click(sender As Object, e As EventArgs) Handles tsbForeColor.Click

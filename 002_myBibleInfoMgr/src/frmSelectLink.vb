@@ -171,10 +171,11 @@ Public Class frmSelectLink
         intRow = StudyDocLinksDataGridView.CurrentRow.Index
 
         'get the docid and bkmk name and exit
-        lngDocId = CType(dt.Rows.Item(intRow).Item("DocId"), Long)
-        intBkmkId = CType(dt.Rows.Item(intRow).Item("BkmkId"), Integer)
-        strBkmkName = CType(dt.Rows.Item(intRow).Item("BookmarkName"), String)
-        strDocName = CType(dt.Rows.Item(intRow).Item("DocName"), String)
+        ' The binding source, not dt, holds the rows in the grid's order once a header sorts it.
+        lngDocId = CType(BindingSource1.Item(intRow).Item("DocId"), Long)
+        intBkmkId = CType(BindingSource1.Item(intRow).Item("BkmkId"), Integer)
+        strBkmkName = CType(BindingSource1.Item(intRow).Item("BookmarkName"), String)
+        strDocName = CType(BindingSource1.Item(intRow).Item("DocName"), String)
         Close()
     End Sub
 

@@ -113,7 +113,7 @@ Public Class frmTaskFormView
             Dim sqlParm As New SqlCeParameter
             sqlParm.ParameterName = "@pNotes"
             sqlParm.Value = Me.rtbTaskNotes.Rtf
-            sqlParm.SqlDbType = SqlDbType.NVarChar
+            sqlParm.SqlDbType = SqlDbType.NText
 
             Dim sqlCmd As New SqlCeCommand
             sqlCmd.CommandText = "UPDATE [StudyTasks] SET [TaskNotes] = @pNotes WHERE [ProjId] = " & lngProjId.ToString & " AND [TaskId] = " & lngTaskId.ToString
@@ -121,6 +121,7 @@ Public Class frmTaskFormView
             sqlCmd.Connection = New SqlCeConnection(clsAppInit.SqlConnectionString)
             sqlCmd.Connection.Open()
             Dim lngRecsAffected As Integer = sqlCmd.ExecuteNonQuery
+            sqlCmd.Connection.Close()
 
         End If
 
@@ -137,8 +138,9 @@ Public Class frmTaskFormView
 
     Private Sub tsbFont_Click(sender As System.Object, e As System.EventArgs) Handles tsbFont.Click
         Dim fd As New FontDialog()
-        fd.ShowDialog()
-        Me.rtbTaskNotes.SelectionFont = fd.Font
+        If fd.ShowDialog() = DialogResult.OK Then
+            Me.rtbTaskNotes.SelectionFont = fd.Font
+        End If
     End Sub
 
     Private Sub tsbToggleBulletList_Click(sender As System.Object, e As System.EventArgs) Handles tsbToggleBulletList.Click

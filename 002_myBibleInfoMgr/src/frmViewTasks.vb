@@ -21,7 +21,7 @@ Public Class frmViewTasks
         Catch ex As System.Exception
             ' Handle the error.
             MsgBox(ex.Message)
-            Debugger.Break()
+            If Debugger.IsAttached Then Debugger.Break()
         End Try
         ' Fill the binding source with the data
         bsTasks.DataSource = tTasks
@@ -64,6 +64,13 @@ Public Class frmViewTasks
         dtSort.Columns.Add(dcSort)
         ' An empty box or a 0 leaves that field out of the sort; other values must parse as Int32
         ' for the SortOrder column.
+        For Each tbSort As TextBox In {tbSortProjName, tbSortName, tbSortStartDt, tbSortEndDt, tbSortPriority, tbSortStatus}
+            If tbSort.Text.Length > 0 AndAlso Not Integer.TryParse(tbSort.Text, Nothing) Then
+                MsgBox("Sort order must be a whole number.", MsgBoxStyle.Information)
+                tbSort.Focus()
+                Exit Sub
+            End If
+        Next
         If tbSortProjName.Text.Length > 0 And tbSortProjName.Text <> "0" Then
             dtSort.Rows.Add("ProjName", tbSortProjName.Text)
         End If
@@ -100,6 +107,9 @@ Public Class frmViewTasks
 
     Private Sub butViewTaskDetail_Click(sender As System.Object, e As System.EventArgs) Handles butViewTaskDetail.Click
         ' Lookup task detail for current record
+        If DataGridView1.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         Dim iRow = DataGridView1.CurrentCell.RowIndex
         Dim iCol As Integer = DataGridView1.CurrentCell.ColumnIndex
         Dim lStudyProjId As Long = DataGridView1.CurrentRow.DataBoundItem("ProjId")

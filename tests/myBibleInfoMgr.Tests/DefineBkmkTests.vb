@@ -55,6 +55,25 @@ Public Class DefineBkmkTests
     End Sub
 
     ''' <summary>
+    ''' A document whose "Topic\DocName" is shorter than "MBIM" opens its bookmark too.
+    ''' </summary>
+    <Fact>
+    Public Sub ShortDocumentNameOpensTheBookmark()
+        frmMain.Close()
+        modFuncts.dbUpdateRecord("[StudyTopics]", "[TopicTitle]", "'A'", "[TopicId] = 5")
+        modFuncts.dbUpdateRecord("[StudyDocs]", "[DocName]", "'B'", "[DocId] = 1")
+        Dim frmShort As New frmEditDoc
+        frmShort.Show()
+        Assert.Equal("A\B", frmEditDoc.StudyDocName)
+        WhenShown(Of frmDefineBkmk)(Sub(frmBkmk)
+                                        Assert.Equal("[Saved]", frmBkmk.tbBkmkName.Text)
+                                        frmBkmk.butCancel.PerformClick()
+                                    End Sub)
+        frmShort.butDefineBkmk.PerformClick()
+        frmShort.Close()
+    End Sub
+
+    ''' <summary>
     ''' A bookmark with no row is reported with -1.
     ''' </summary>
     <Fact>

@@ -21,6 +21,15 @@ Public Class DefineNewDocTests
         Assert.Equal(DialogResult.OK, CType(clsAppInit.LastFormProcessResult, DialogResult))
         Assert.True(Directory.Exists(Path.Combine(strFolder, "Docs", "My Faith")))
         Assert.Equal("My Faith\Grace.rtf", frmEditDoc.StudyDocName)
+        ' A topic title shorter than "MBIM" takes a document too.
+        AddRows("[StudyTopics]", "[TopicId],[TopicTitle],[MemberId]", "6,'Joy',1")
+        WhenShown(Of frmDefineNewDoc)(Sub(frm)
+                                          frm.tbDocName.Text = "Hope.rtf"
+                                          frm.cbTopics.SelectedIndex = frm.cbTopics.FindStringExact("Joy")
+                                          frm.butOk.PerformClick()
+                                      End Sub)
+        frmMain.butNewDoc.PerformClick()
+        Assert.Equal(6, modFuncts.dbLookupLng("[StudyDocs]", "[TopicId]", "[DocName] = 'Hope.rtf'"))
         frmMain.Close()
     End Sub
 
@@ -58,7 +67,7 @@ Public Class DefineNewDocTests
     End Sub
 
     ''' <summary>
-    ''' An empty name and the NONE topic are refused: the dialog stays open and adds no row.
+    ''' An empty name, the NONE topic and no topic are refused: the dialog stays open and adds no row.
     ''' </summary>
     <Fact>
     Public Sub EmptyNameAndNoneTopicAreRefused()
@@ -76,8 +85,15 @@ Public Class DefineNewDocTests
         Application.DoEvents()
         Assert.True(frmDoc.Visible)
         Assert.Equal("NONE", frmDoc.cbTopics.Text)
+        ' No topic, as Add Topic leaves the combo.
+        frmDoc.cbTopics.Text = ""
+        AnswerMsgBox("OK")
+        frmDoc.butOk.PerformClick()
+        Application.DoEvents()
+        Assert.True(frmDoc.Visible)
         Assert.Contains("Must specify a document name.", Messages(0))
         Assert.Contains("Must select different Topic to assign document.", Messages(1))
+        Assert.Contains("Must select different Topic to assign document.", Messages(2))
         Assert.Equal(-1, modFuncts.dbLookupLng("[StudyDocs]", "[DocId]", "[DocName] = 'Grace.rtf'"))
         frmDoc.Close()
     End Sub

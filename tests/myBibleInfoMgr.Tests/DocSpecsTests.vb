@@ -87,6 +87,21 @@ Public Class DocSpecsTests
     End Sub
 
     ''' <summary>
+    ''' Agreeing to replace the document of the new name, then cancelling at the menu, keeps that
+    ''' document's file and row.
+    ''' </summary>
+    <Fact>
+    Public Sub CancelAfterAgreeingToReplaceKeepsTheOtherDocument()
+        AddRows("[StudyDocs]", "[DocId],[DocName],[TopicId],[MemberId]", "2,'Mercy.rtf',5,1")
+        File.WriteAllText(strTopicFolder & "Mercy.rtf", "{\rtf1 Mercy}")
+        AnswerMsgBox("Yes")
+        EditSpecs(Sub(frmDoc) frmDoc.tbDocName.Text = "Mercy.rtf", "3")
+        Assert.True(File.Exists(strTopicFolder & "Mercy.rtf"))
+        Assert.Equal(2, modFuncts.dbLookupLng("[StudyDocs]", "[DocId]", "[DocName] = 'Mercy.rtf'"))
+        Assert.Equal("Grace.rtf", modFuncts.dbLookup("[StudyDocs]", "[DocName]", "[DocId] = 1"))
+    End Sub
+
+    ''' <summary>
     ''' A copy gets the next document id, its bookmarks and links copied with new ids, the id
     ''' counters moved on and the file copied; the original is kept.
     ''' </summary>

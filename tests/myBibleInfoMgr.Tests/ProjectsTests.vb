@@ -39,7 +39,7 @@ Public Class ProjectsTests
 
     ''' <summary>
     ''' Add Task makes a task of the selected project; OK in frmTaskFormView saves its fields and
-    ''' rich-text notes.
+    ''' rich-text notes. A cancelled font dialog leaves the notes' font as it was.
     ''' </summary>
     <Fact>
     Public Sub AddedTaskIsSavedWithItsNotes()
@@ -53,6 +53,11 @@ Public Class ProjectsTests
                                           frmTask.TaskDescTextBox.Text = "Outline the letter"
                                           frmTask.TaskStatusComboBox.Text = "Active"
                                           frmTask.rtbTaskNotes.Text = "Chapters 1 to 8"
+                                          frmTask.rtbTaskNotes.SelectAll()
+                                          frmTask.rtbTaskNotes.SelectionFont = New Drawing.Font("Serif", 14)
+                                          WhenShown(Of Form)(Sub(frmFont) frmFont.CancelButton.PerformClick(), "DialogForm")
+                                          frmTask.tsbFont.PerformClick()
+                                          Assert.Equal(14, frmTask.rtbTaskNotes.SelectionFont.Size)
                                           frmTask.butOk.PerformClick()
                                       End Sub)
         frmProjs.butAddTask.PerformClick()
@@ -66,6 +71,9 @@ Public Class ProjectsTests
         Assert.StartsWith("{\rtf", drTask("TaskNotes").ToString)
     End Sub
 
+    ''' <summary>
+    ''' Cancel saves nothing; a cancelled font dialog leaves the notes' font as it was.
+    ''' </summary>
     <Fact>
     Public Sub ProjectCancelSavesNothing()
         NewDatabase()
@@ -75,6 +83,12 @@ Public Class ProjectsTests
         frmProjs.StudyProjsBindingSource.Position = frmProjs.StudyProjsBindingSource.Find("ProjId", 7)
         WhenShown(Of frmProjectFormView)(Sub(frmProj)
                                              Assert.Equal("Romans Study", frmProj.ProjNameTextBox.Text)
+                                             frmProj.rtbProjNotes.Text = "Read chapter one"
+                                             frmProj.rtbProjNotes.SelectAll()
+                                             frmProj.rtbProjNotes.SelectionFont = New Drawing.Font("Serif", 14)
+                                             WhenShown(Of Form)(Sub(frmFont) frmFont.CancelButton.PerformClick(), "DialogForm")
+                                             frmProj.tsbFont.PerformClick()
+                                             Assert.Equal(14, frmProj.rtbProjNotes.SelectionFont.Size)
                                              frmProj.ProjNameTextBox.Text = "Dropped"
                                              frmProj.ValidateChildren()
                                              frmProj.butCancel.PerformClick()

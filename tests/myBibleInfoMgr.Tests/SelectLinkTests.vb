@@ -20,7 +20,8 @@ Public Class SelectLinkTests
     End Function
 
     ''' <summary>
-    ''' Each anchor is listed with its document and bookmark; Open hands back the chosen one.
+    ''' Each anchor is listed with its document and bookmark; Open hands back the chosen one, also
+    ''' when the list is sorted.
     ''' </summary>
     <Fact>
     Public Sub OpenHandsBackTheChosenAnchor()
@@ -30,7 +31,9 @@ Public Class SelectLinkTests
         Assert.Equal("Hope.rtf", grdLinks.Rows(0).Cells("DocName").Value)
         Assert.Equal("[Hope5]", grdLinks.Rows(0).Cells("BookmarkName").Value)
         Assert.Equal("1 Cor 13", grdLinks.Rows(1).Cells("BookmarkDescr").Value)
-        grdLinks.CurrentCell = grdLinks.Rows(1).Cells("DocName")
+        ' Sorted as a click on the column header sorts it.
+        grdLinks.Sort(grdLinks.Columns("DocName"), ComponentModel.ListSortDirection.Descending)
+        grdLinks.CurrentCell = grdLinks.Rows(0).Cells("DocName")
         frmLinks.butOk.PerformClick()
         Assert.Equal(3, frmLinks.StudyDocId)
         Assert.Equal(7, frmLinks.StudyBkmkId)

@@ -25,6 +25,16 @@ Public Class ViewTasksTests
         frmTasks.tbSortName.Text = "1"
         frmTasks.butResort.PerformClick()
         Assert.Equal("Romans/Outline,Acts/Zion", ShownTasks(frmTasks))
+        ' A sort number that is not a whole number is told and leaves the order as it is.
+        frmTasks.tbSortName.Text = "first"
+        AnswerMsgBox("OK")
+        frmTasks.butResort.PerformClick()
+        frmTasks.tbSortName.Text = "1"
+        frmTasks.tbSortStatus.Text = "last"
+        AnswerMsgBox("OK")
+        frmTasks.butResort.PerformClick()
+        Assert.Equal("Romans/Outline,Acts/Zion", ShownTasks(frmTasks))
+        Assert.Equal(2, Messages.Where(Function(strMsg) strMsg.Contains("Sort order must be a whole number.")).Count)
         frmTasks.Close()
         clsAppInit.MemberRights = 2
         clsAppInit.MemberId = 2
@@ -35,7 +45,8 @@ Public Class ViewTasksTests
     End Sub
 
     ''' <summary>
-    ''' View Task Detail: Ok saves the task and its values show in the grid; Cancel saves nothing.
+    ''' View Task Detail: Ok saves the task and its values show in the grid; Cancel saves nothing;
+    ''' with no task listed nothing opens.
     ''' </summary>
     <Fact>
     Public Sub TaskDetailIsSavedAndShownOrCancelled()
@@ -59,6 +70,14 @@ Public Class ViewTasksTests
         frmTasks.butViewTaskDetail.PerformClick()
         Assert.Equal("Outline Romans", frmTasks.DataGridView1.CurrentRow.Cells("TaskName").Value)
         Assert.Equal("Outline Romans", modFuncts.dbLookup("[StudyTasks]", "[TaskName]", "[TaskId] = 1"))
+        frmTasks.Close()
+        ' A member with no tasks gets no detail.
+        clsAppInit.MemberRights = 2
+        clsAppInit.MemberId = 3
+        frmTasks = New frmViewTasks
+        frmTasks.Show()
+        Assert.Equal(0, frmTasks.DataGridView1.RowCount)
+        frmTasks.butViewTaskDetail.PerformClick()
         frmTasks.Close()
     End Sub
 End Class

@@ -1,17 +1,17 @@
 Public Class rtbUIElemsTests
     ''' <summary>
     ''' b sets the starting status without the event; setting rtbChangeStatus raises it once, after
-    ''' the new value is stored.
+    ''' the new value is stored, naming that property.
     ''' </summary>
     <Fact>
     Public Sub StatusChangeRaisesPropertyChanged()
         Dim objStatus As New MBSAControlLibrary.rtbUIElems
         Dim lstSeen As New List(Of String)
-        AddHandler CType(objStatus, ComponentModel.INotifyPropertyChanged).PropertyChanged, Sub(sender, e) lstSeen.Add(objStatus.rtbChangeStatus)
+        AddHandler CType(objStatus, ComponentModel.INotifyPropertyChanged).PropertyChanged, Sub(sender, e) lstSeen.Add(e.PropertyName & "=" & objStatus.rtbChangeStatus)
         objStatus.b("Saved")
         Assert.Empty(lstSeen)
         Assert.Equal("Saved", objStatus.rtbChangeStatus)
         objStatus.rtbChangeStatus = "Changed"
-        Assert.Equal({"Changed"}, lstSeen)
+        Assert.Equal({"rtbChangeStatus=Changed"}, lstSeen)
     End Sub
 End Class
