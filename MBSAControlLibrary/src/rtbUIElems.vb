@@ -9,7 +9,7 @@ Public Class rtbUIElems
     ''' Sets the starting status without raising the change event, so bound views are not
     ''' notified.
     ''' </summary>
-    Public Sub b(strInitialSetting As String)
+    Public Sub SetInitialStatus(strInitialSetting As String)
         strStatus = strInitialSetting
     End Sub
 

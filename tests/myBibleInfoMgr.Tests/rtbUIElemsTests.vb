@@ -1,6 +1,6 @@
 Public Class rtbUIElemsTests
     ''' <summary>
-    ''' b sets the starting status without the event; setting rtbChangeStatus raises it once, after
+    ''' SetInitialStatus sets the starting status without the event; setting rtbChangeStatus raises it once, after
     ''' the new value is stored, naming that property.
     ''' </summary>
     <Fact>
@@ -8,7 +8,7 @@ Public Class rtbUIElemsTests
         Dim objStatus As New MBSAControlLibrary.rtbUIElems
         Dim lstSeen As New List(Of String)
         AddHandler CType(objStatus, ComponentModel.INotifyPropertyChanged).PropertyChanged, Sub(sender, e) lstSeen.Add(e.PropertyName & "=" & objStatus.rtbChangeStatus)
-        objStatus.b("Saved")
+        objStatus.SetInitialStatus("Saved")
         Assert.Empty(lstSeen)
         Assert.Equal("Saved", objStatus.rtbChangeStatus)
         objStatus.rtbChangeStatus = "Changed"
