@@ -172,36 +172,34 @@ Public Class frmSelectLink
 
         'get the docid and bkmk name and exit
         ' The binding source, not dt, holds the rows in the grid's order once a header sorts it.
-        lngDocId = CType(BindingSource1.Item(intRow).Item("DocId"), Long)
-        intBkmkId = CType(BindingSource1.Item(intRow).Item("BkmkId"), Integer)
-        strBkmkName = CType(BindingSource1.Item(intRow).Item("BookmarkName"), String)
-        strDocName = CType(BindingSource1.Item(intRow).Item("DocName"), String)
+        lngDocId = BindingSource1.Item(intRow).Item("DocId")
+        intBkmkId = BindingSource1.Item(intRow).Item("BkmkId")
+        strBkmkName = BindingSource1.Item(intRow).Item("BookmarkName")
+        strDocName = BindingSource1.Item(intRow).Item("DocName")
         Close()
     End Sub
 
     Private Sub butDeleteLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDeleteLink.Click
         'Verify Delete 
         If StudyDocLinksDataGridView.CurrentRow IsNot Nothing AndAlso MsgBox("Verify Delete Link", MsgBoxStyle.YesNo, "Verify Action") = MsgBoxResult.Yes Then
-            Dim intDocId As Integer, intBkmkId As Integer
+            Dim intLinkDocIdCol As Integer, intBkmkIdCol As Integer
             ' These locals shadow the fields of the same names, so a delete never changes what
             ' StudyDocId returns.
-            Dim lngLinkDocId As Long, lngDocId As Long, intBookmarkId As Integer, lngBkmkId As Long
+            Dim lngLinkDocId As Long, lngDocId As Long, intDocIdCol As Integer, lngBkmkId As Long
             ' If yes then delete; otherwise return
             'Determine which row is selected
             'Get the LinkDocId for that row 
             'Get the DocId for that Row 
             'Get the BkmkId for that Row.
-            'Get the indicies of the intLinkDocId, intDocId, intBkmkId columns
-            intDocId = Me.StudyDocLinksDataGridView.Columns("LinkDocId").Index
-            ' intDocId holds the index of the LinkDocId column, and intBookmarkId holds the index
-            ' of the DocId column.
-            intBookmarkId = Me.StudyDocLinksDataGridView.Columns("DocId").Index
-            intBkmkId = Me.StudyDocLinksDataGridView.Columns("BkmkId").Index
+            'Get the indicies of the LinkDocId, DocId, BkmkId columns
+            intLinkDocIdCol = Me.StudyDocLinksDataGridView.Columns("LinkDocId").Index
+            intDocIdCol = Me.StudyDocLinksDataGridView.Columns("DocId").Index
+            intBkmkIdCol = Me.StudyDocLinksDataGridView.Columns("BkmkId").Index
 
             ' Get the LinkDocId   for the current row 
-            lngLinkDocId = CType(Me.StudyDocLinksDataGridView.Item(intDocId, Me.StudyDocLinksDataGridView.CurrentRow.Index).Value(), Long)
-            lngDocId = CType(Me.StudyDocLinksDataGridView.Item(intBookmarkId, Me.StudyDocLinksDataGridView.CurrentRow.Index).Value(), Long)
-            lngBkmkId = CType(Me.StudyDocLinksDataGridView.Item(intBkmkId, Me.StudyDocLinksDataGridView.CurrentRow.Index).Value(), Long)
+            lngLinkDocId = Me.StudyDocLinksDataGridView.Item(intLinkDocIdCol, Me.StudyDocLinksDataGridView.CurrentRow.Index).Value()
+            lngDocId = Me.StudyDocLinksDataGridView.Item(intDocIdCol, Me.StudyDocLinksDataGridView.CurrentRow.Index).Value()
+            lngBkmkId = Me.StudyDocLinksDataGridView.Item(intBkmkIdCol, Me.StudyDocLinksDataGridView.CurrentRow.Index).Value()
 
             '    Use the above to delete that one record via an SQL
             DbDeleteRecords("[StudyDocLinks]", "[LinkDocId] = " & lngLinkDocId.ToString & " AND [AnchorDocId] = " & lngDocId.ToString _
