@@ -77,8 +77,6 @@ Public Class frmDefineBkmk
         SetPreferences(Me)
 
         Me.Refresh()
-        If intBkmkId < 1 Then
-        End If
         Me.taBkmks.Connection.ConnectionString = clsAppInit.SqlConnectionString
         Me.taBkmks.Fill(Me.MyBibleStudyDataDataSet.StudyBkmks)
         ' Try to get the row associated with the key.

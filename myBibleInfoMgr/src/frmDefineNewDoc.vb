@@ -39,16 +39,10 @@ Public Class frmDefineNewDoc
     End Property
 
     Private Sub butOk_Click(sender As System.Object, e As System.EventArgs) Handles butOk.Click
-        Dim booReturn As Boolean = False
         Dim lngReturn As Int64
         Dim strChoice As String = "0"
-        Dim REPL As String
-        Dim WHERE As String = ""
         Dim strNewDoc As String
-        Dim FIELDS As String = ""
-        Dim VALUES As String = ""
 
-        REPL = Chr(176)
         ' Saved so the shared id can be put back if UpdateDocSpecs fails.
         lngOrigDocId = lngDocId
         If tbDocName.Text.Length = 0 Then
@@ -231,15 +225,12 @@ Public Class frmDefineNewDoc
         Dim booSuccess As Boolean = True
         Dim strPkeys As String = ""
         Dim strKeys As String = ""
-        Dim lngNewPkey As Int64
         Dim lngNewLinkId As Int64
-        Dim lngMaxLinkDocId As Int64
         Dim lngMaxBkmkId As Integer
         Dim strOldBkmkId As String = ""
         Dim strReplace As String
         Dim lngLinkDocId As Int64
         Dim lngAnchorDocId As Int64
-        Dim lngOldBkmkId As Int64
 
         strReplace = Chr(176)
         dtRecords = modFuncts.dbGetDataTable("SELECT * FROM [StudyBkmks] WHERE [DocId] = " & lngOldId.ToString)
@@ -459,9 +450,6 @@ Public Class frmDefineNewDoc
     ''' current member's rows unless MemberRights is 1.
     ''' </summary>
     Private Sub frmDefineNewDoc_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Dim dvTopics As DataView
-        Dim strFilter As String
-
         '20160710 populate project and task cbbs
         Me.StudySubtopicsTableAdapter.Connection.ConnectionString = clsAppInit.SqlConnectionString
         Me.StudySubtopicsTableAdapter.Fill(Me.MyBibleStudyDataDataSet.StudySubtopics)
@@ -757,13 +745,11 @@ Public Class frmDefineNewDoc
         Dim lngSubtopicId As Int64
         Dim strSubtopic As String = ""
         Dim strWhere As String = ""
-        Dim lngBkmkId As Int64 = 0
         Dim intUpdReturn As Integer = 0
         Dim lngDefaultTopicId As Int64 = 0
         Dim lngDefaultSubtopicId As Int64 = 0
         Dim strUpdValues As String = ""
         Dim strUpdWhere As String = ""
-        Dim strParentTitle As String
 
         'called when checking myBible bookmarks for ones that previously had mbim topics
 

@@ -29,14 +29,7 @@ Public Class frmProjectFormView
             rtbProjNotes.Enabled = True
             tsProjNotes.Visible = True
 
-            Dim sql As String = "[StudyProjs]"
-            Dim fld As String = "[ProjNotes]"
-            Dim where As String = "[ProjId] = " & lngProjId.ToString
-
-            Dim rtfString As String = dbLookup(sql, fld, where)
-            Dim enc As System.Text.UnicodeEncoding = New System.Text.UnicodeEncoding
-            Dim byteArr() As Byte = enc.GetBytes(rtfString)
-            rtbProjNotes.Rtf = enc.GetString(byteArr)
+            rtbProjNotes.Rtf = dbLookup("[StudyProjs]", "[ProjNotes]", "[ProjId] = " & lngProjId.ToString)
 
             Me.ProjNotesTextbox.Visible = False
             Me.ProjNotesTextbox.Enabled = False
@@ -82,7 +75,7 @@ Public Class frmProjectFormView
             _icmd.Connection = New SqlServerCe.SqlCeConnection(clsAppInit.SqlConnectionString)
             _icmd.Connection.Open()
 
-            Dim _rowsAffected As Int32 = _icmd.ExecuteNonQuery()
+            _icmd.ExecuteNonQuery()
             _icmd.Connection.Close()
         End If
         Me.Close()

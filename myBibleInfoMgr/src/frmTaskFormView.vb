@@ -87,12 +87,8 @@ Public Class frmTaskFormView
         If clsAppInit.AppVersionLevel > 0 Then
             Me.rtbTaskNotes.Visible = True
             Me.rtbTaskNotes.Enabled = True
-            Dim bytNotes As Byte()
             'Need to do a lookup on Db to get equivalent rtf format
-            Dim strNotes As String = modFuncts.dbLookup("[StudyTasks]", "[TaskNotes]", "[ProjId] = " & lngProjId.ToString & " AND [TaskId] = " & lngTaskId.ToString)
-            Dim uniEncoding As New System.Text.UnicodeEncoding
-            bytNotes = uniEncoding.GetBytes(strNotes)
-            Me.rtbTaskNotes.Rtf = uniEncoding.GetString(bytNotes)
+            Me.rtbTaskNotes.Rtf = modFuncts.dbLookup("[StudyTasks]", "[TaskNotes]", "[ProjId] = " & lngProjId.ToString & " AND [TaskId] = " & lngTaskId.ToString)
             Me.TaskNotesTextbox.Visible = False
             Me.TaskNotesTextbox.Enabled = False
         End If
@@ -120,7 +116,7 @@ Public Class frmTaskFormView
             sqlCmd.Parameters.Add(sqlParm)
             sqlCmd.Connection = New SqlCeConnection(clsAppInit.SqlConnectionString)
             sqlCmd.Connection.Open()
-            Dim lngRecsAffected As Integer = sqlCmd.ExecuteNonQuery
+            sqlCmd.ExecuteNonQuery()
             sqlCmd.Connection.Close()
 
         End If

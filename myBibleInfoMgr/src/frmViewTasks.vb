@@ -1,9 +1,8 @@
 Imports System.Data.SqlServerCe
 
 Public Class frmViewTasks
-    Dim aTask As New SqlCeDataAdapter
+    Dim daTasks As New SqlCeDataAdapter
     Dim conData As New SqlCeConnection
-    Dim dsTasks As New DataSet
     Dim tTasks As New DataTable
     Dim bsTasks As New BindingSource
     Private Sub frmViewTasks_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -14,10 +13,10 @@ Public Class frmViewTasks
         sSQL = "SELECT StudyProjs.ProjId, StudyProjs.ProjName AS ProjName, StudyTasks.* FROM StudyTasks INNER JOIN StudyProjs ON StudyTasks.ProjId = StudyProjs.ProjId WHERE ([TaskName] != 'NONE')"
         commandData = New SqlCeCommand(sSQL, conData)
         commandData.CommandType = System.Data.CommandType.Text
-        aTask.TableMappings.Add("Table", "StudyTasks")
-        aTask.SelectCommand = commandData
+        daTasks.TableMappings.Add("Table", "StudyTasks")
+        daTasks.SelectCommand = commandData
         Try
-            aTask.Fill(tTasks)
+            daTasks.Fill(tTasks)
         Catch ex As System.Exception
             ' Handle the error.
             MsgBox(ex.Message)
@@ -110,8 +109,6 @@ Public Class frmViewTasks
         If DataGridView1.CurrentRow Is Nothing Then
             Exit Sub
         End If
-        Dim iRow = DataGridView1.CurrentCell.RowIndex
-        Dim iCol As Integer = DataGridView1.CurrentCell.ColumnIndex
         Dim lStudyProjId As Long = DataGridView1.CurrentRow.DataBoundItem("ProjId")
         Dim lTaskId As Long = DataGridView1.CurrentRow.DataBoundItem("TaskId")
         frmTaskFormView.StudyTaskId = lTaskId      ' set task id for reference
