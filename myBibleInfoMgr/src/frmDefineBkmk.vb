@@ -135,7 +135,7 @@ Public Class frmDefineBkmk
     Private Sub butOk_Click(sender As Object, e As EventArgs) Handles butOk.Click
         Dim lngSubTopicId As Long
         Dim lngTopicId As Long
-        Dim astr176 As String = Chr(176)
+        Dim strSeparator As String = Chr(176)
         ' Must make these checks to prevent failure.
         ' Depending on code for loading the separate listboxes, both
         Dim recs As Integer
@@ -174,9 +174,9 @@ Public Class frmDefineBkmk
             ' quotes are doubled so they stay inside the SQL string literal. For example, name
             ' [God's Word], description Intro, topic 3, no subtopic gives '[God''s
             ' Word]'°'Intro'°3°0.
-            strValues = "'" & tbBkmkName.Text.Replace("'", "''") & "'" & astr176 & _
-                                "'" & tbBkmkDescr.Text.Replace("'", "''") & "'" & astr176 & _
-                                lngTopicId.ToString & astr176 & lngSubTopicId.ToString()
+            strValues = "'" & tbBkmkName.Text.Replace("'", "''") & "'" & strSeparator & _
+                                "'" & tbBkmkDescr.Text.Replace("'", "''") & "'" & strSeparator & _
+                                lngTopicId.ToString & strSeparator & lngSubTopicId.ToString()
             strFields = "[BkmkName],[BkmkDescr],[TopicId],[SubtopicId]"
 
             ' tbBkmkId is read-only and holds intBkmkId, so the key matches the row loaded in
