@@ -259,6 +259,7 @@ Public Class frmDefineBkmk
         ' accordingly.
 
         StudySubtopicsBindingSource.Filter = "TopicId = " & cbTopics.SelectedValue.ToString
+        cbSubTopics.SelectedIndex = StudySubtopicsBindingSource.Position
         cbSubTopics.Refresh()
 
     End Sub

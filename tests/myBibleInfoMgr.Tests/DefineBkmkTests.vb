@@ -42,6 +42,28 @@ Public Class DefineBkmkTests
         frmMain.Close()
     End Sub
 
+    ''' <summary>
+    ''' A topic picked as a user picks it refilters the subtopics; Ok saves the subtopic then shown.
+    ''' </summary>
+    <Fact>
+    Public Sub NewTopicSavesTheSubtopicShown()
+        AddRows("[StudyTopics]", "[TopicId],[TopicTitle],[MemberId]", "6,'Prophecy',1")
+        AddRows("[StudySubtopics]", "[TopicId],[SubtopicId],[SubtopicTitle]", "6,2,'Revelation'", "6,1,'Daniel'")
+        modFuncts.dbUpdateRecord("[StudyBkmks]", "[SubtopicId]", "1", "[PKeyId] = 1")
+        Dim miCommitted As Reflection.MethodInfo = GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        WhenShown(Of frmDefineBkmk)(Sub(frmBkmk)
+                                        frmBkmk.cbTopics.SelectedIndex = frmBkmk.cbTopics.FindStringExact("Prophecy")
+                                        miCommitted.Invoke(frmBkmk.cbTopics, {EventArgs.Empty})
+                                        Assert.Equal("Daniel", frmBkmk.cbSubTopics.Text)
+                                        frmBkmk.butOk.PerformClick()
+                                    End Sub)
+        frmMain.butDefineBkmk.PerformClick()
+        Dim drBkmk As DataRow = modFuncts.DBGetRow("[StudyBkmks]", "[PKeyId] = 1")
+        Assert.Equal(6, CInt(drBkmk("TopicId")))
+        Assert.Equal(1, CInt(drBkmk("SubtopicId")))
+        frmMain.Close()
+    End Sub
+
     <Fact>
     Public Sub CancelSavesNothing()
         WhenShown(Of frmDefineBkmk)(Sub(frmBkmk)
