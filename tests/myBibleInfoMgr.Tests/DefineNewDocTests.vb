@@ -46,14 +46,11 @@ Public Class DefineNewDocTests
         AddRows("[StudyTasks]", "[ProjId],[TaskId],[TaskName],[MemberId]", "4,3,'Write notes',1", "4,2,'Read chapter 3',1")
         Dim frmMain As New frmEditDoc
         frmMain.Show()
-        Dim miCommitted As Reflection.MethodInfo = GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         WhenShown(Of frmDefineNewDoc)(Sub(frm)
                                           frm.tbDocName.Text = "Hope"
                                           frm.ValidateChildren()
-                                          frm.cbTopics.SelectedIndex = frm.cbTopics.FindStringExact("My Salvation")
-                                          miCommitted.Invoke(frm.cbTopics, {EventArgs.Empty})
-                                          frm.cbProjects.SelectedIndex = frm.cbProjects.FindStringExact("Study Romans")
-                                          miCommitted.Invoke(frm.cbProjects, {EventArgs.Empty})
+                                          PickAsUser(frm.cbTopics, "My Salvation")
+                                          PickAsUser(frm.cbProjects, "Study Romans")
                                           Assert.Equal("Grace Alone", frm.cbSubtopics.Text)
                                           Assert.Equal("Read chapter 3", frm.cbTasks.Text)
                                           frm.butOk.PerformClick()

@@ -33,6 +33,16 @@ Public Module TestDb
     End Sub
 
     ''' <summary>
+    ''' Selects the item of that text in a combo box and raises SelectionChangeCommitted, as a user's
+    ''' pick does; setting SelectedIndex in code does not raise it.
+    ''' </summary>
+    Public Sub PickAsUser(ByVal cbBox As ComboBox, ByVal strItem As String)
+        cbBox.SelectedIndex = cbBox.FindStringExact(strItem)
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+            .Invoke(cbBox, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
     ''' Runs the action on the next visible window of type T (and of that class name, when given),
     ''' from a timer, so that a modal window shown by the code under test is answered.
     ''' </summary>
